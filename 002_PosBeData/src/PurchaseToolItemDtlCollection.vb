@@ -1,0 +1,189 @@
+Imports System.ServiceModel
+Imports PosCommon
+Imports PosCommon.ApplicationAndUserSettingsCommon
+Imports GalriVik
+
+''' <summary>
+''' List of purchase-tool item details that loads, tracks and saves its entries through the
+''' DataManager's data services.
+''' </summary>
+Public Class PurchaseToolItemDtlCollection 
+	Inherits BindingListView(Of PurchaseToolItemDtl)
+    Private m_QueryHelper As New PurchaseToolItemDtlQueryHelper
+    Private m_OrderByField As String = ""
+    Private m_DataManager As DataManager
+
+    Public Sub New(ByVal dm As DataManager)
+        m_DataManager = dm
+
+    End Sub
+
+    Public Sub New()
+
+    End Sub
+
+
+	Public ReadOnly Property DataManager As DataManager
+		Get
+			Return m_DataManager
+		End Get
+	End Property
+
+    Protected Overrides Function AddNewCore() As Object
+        Return NewPurchaseToolItemDtl()
+    End Function
+
+    Public Function NewPurchaseToolItemDtl() As PurchaseToolItemDtl
+        Return NewPurchaseToolItemDtl(True)
+    End Function
+    ''' <summary>
+    ''' With LoadDefaults False the item gets no GUID or defaults, because loading fills both from a
+    ''' DTO. Either way the item joins this list at once.
+    ''' </summary>
+    Public Function NewPurchaseToolItemDtl(ByVal LoadDefaults As Boolean) As PurchaseToolItemDtl
+
+        Dim retVal As New PurchaseToolItemDtl
+        retVal.ParentList = Me
+
+        If LoadDefaults Then
+			retVal.DtoGUID = System.Guid.NewGuid()
+			retVal.LoadDefaults()
+		End If
+		Me.Add(retVal)
+        Return retVal
+    End Function
+
+    Public ReadOnly Property Query As PurchaseToolItemDtlQueryHelper
+        Get
+
+            Return m_QueryHelper
+        End Get
+    End Property
+
+    Public Property OrderbyField As String
+        Get
+            Return m_OrderByField
+        End Get
+        Set(ByVal value As String)
+            m_OrderByField = value
+        End Set
+    End Property
+
+    Public Sub LoadDataUsingQuery()
+
+        MyBase.ClearItems() ' maybe should update  and add any backing list items not just remove them
+
+        Dim dtoList() As dtoPurchaseToolItemDtl
+
+		' The emitter service is used when present. Otherwise the remote DataService is closed
+		' after its single call.
+		Dim EmitterDataService As EmitterDataService = Me.DataManager.EmitterDataService
+		If EmitterDataService IsNot Nothing Then
+			dtoList = EmitterDataService.GetPurchaseToolItemDtls(Query.DataQuery, Me.DataManager.UserAuth).ToArray
+		Else
+			With Me.DataManager.DataService
+				dtoList = .GetPurchaseToolItemDtls(Query.DataQuery, Me.DataManager.UserAuth)
+				.Close()
+			End With
+		End If
+
+		For Each dto In dtoList
+			NewPurchaseToolItemDtl(False).LoadDataFromDto(dto)
+		Next
+    End Sub
+    Public Overrides Sub LoadDataWithDetails(Id As Decimal)
+        MyBase.ClearItems() ' maybe should update  and add any backing list items not just remove them
+
+        Dim dtoList() As dtoPurchaseToolItemDtl
+
+		Dim EmitterDataService As EmitterDataService = Me.DataManager.EmitterDataService
+		If EmitterDataService IsNot Nothing Then
+			dtoList = EmitterDataService.GetPurchaseToolItemDtlWithDetails(Id, Me.DataManager.UserAuth).ToArray
+		Else
+			With Me.DataManager.DataService
+				dtoList = .GetPurchaseToolItemDtlWithDetails(Id, Me.DataManager.UserAuth)
+				.Close()
+			End With
+		End If
+
+		For Each dto In dtoList
+			NewPurchaseToolItemDtl(False).LoadDataFromDto(dto)
+		Next
+    End Sub
+    Public Overrides Sub Update()
+
+        Dim changeList As New List(Of dtoPurchaseToolItemDtl)
+        ' Changed, inserted and deleted entries go out in one batch, so the returned results can
+        ' be merged back by GUID.
+        changeList.AddRange((From dBo In Me Where dBo.HasChanges = True Or dBo.IsInserted = True Select dBo.GetDto))
+        changeList.AddRange((From dBo In Me.DeletedItems Select dBo.GetDto))
+
+		Dim resultList() As dtoPurchaseToolItemDtl
+
+		Dim EmitterDataService As EmitterDataService = Me.DataManager.EmitterDataService
+		If EmitterDataService IsNot Nothing Then
+			resultList = EmitterDataService.UpdatePurchaseToolItemDtls(changeList.ToArray, Me.DataManager.UserAuth).ToArray
+		Else
+			With Me.DataManager.DataService
+				resultList = .UpdatePurchaseToolItemDtls(changeList.ToArray, Me.DataManager.UserAuth)
+                .Close()
+			End With
+		End If
+		MergeDtos(resultList)
+
+	End Sub
+
+	''' <summary>
+	''' A deleted result clears its entry from DeletedItems. Any other result refreshes the item
+	''' with the same GUID or adds a new one.
+	''' </summary>
+	Public Sub MergeDtos(ByVal dtoList() As dtoPurchaseToolItemDtl)
+		For Each dto In dtoList
+			Dim d = dto
+			If d.IsDeleted Then
+				RemoveDeletedItemFromCollectionByGUID(d.DtoGUID)
+			Else
+				GetMatchingOrNewMemberByGUID(d.DtoGUID).LoadDataFromDto(dto)
+			End If
+		Next
+	End Sub
+	Public Function GetMatchingOrNewMemberByGUID(ByVal g As Guid) As PurchaseToolItemDtl
+
+		Dim retVal As PurchaseToolItemDtl = Nothing
+		' Only the first item with this GUID is used. With no match, a new item without defaults
+		' is added to the list.
+		Dim trialVal = (From s In Me Where s.DtoGUID = g Select s)
+		If trialVal IsNot Nothing AndAlso trialVal.Count > 0 Then
+			retVal = trialVal(0)
+		Else
+			retVal = NewPurchaseToolItemDtl(False)
+		End If
+
+		Return retVal
+	End Function
+
+    Private Sub RemoveDeletedItemFromCollectionByGUID(ByVal g As Guid)
+        ' Scans from the end and stops at the first match, so at most one entry per GUID is
+        ' removed.
+        For i As Integer = Me.DeletedItems.Count - 1 To 0 Step -1
+            If Me.DeletedItems(i).DtoGUID = g Then
+                Me.DeletedItems.RemoveAt(i)
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The clone shares the DataManager and copies only current items. Deleted items, the query and
+    ''' the sort field start fresh.
+    ''' </summary>
+    Public Function GetClone() As PurchaseToolItemDtlCollection
+        Dim cloneIt As New PurchaseToolItemDtlCollection(Me.m_DataManager)
+        For Each dBo In Me
+            cloneIt.Add(dBo.GetClone)
+
+        Next
+        Return cloneIt
+    End Function
+
+End Class

@@ -1,0 +1,237 @@
+''' <summary>
+''' Binding list of RefMfgOrderSts rows. It loads them from the data service, tracks edits and
+''' deletions, and sends them all back in one Update call.
+''' </summary>
+Public Class RefMfgOrderStsCollection
+    Inherits GalriVik.BindingListView(Of RefMfgOrderSts)
+
+#Region " Declarations "
+
+	Private m_QueryHelper As PosCommon.RefMfgOrderStsQueryHelper = New PosCommon.RefMfgOrderStsQueryHelper
+
+	Private m_OrderByField As String = ""
+
+	''' <summary>
+	''' The parameterless constructor leaves this Nothing, so loading and Update need the
+	''' DataManager overload.
+	''' </summary>
+	Private m_DataManager As DataManager
+
+#End Region
+
+#Region " Constructors / Initialization "
+
+	''' <summary>
+	''' Initializes a new instance of the RefMfgOrderStsCollection class.
+	''' </summary>
+	Public Sub New(ByVal dm As DataManager)
+		MyBase.new()
+		m_DataManager = dm
+	End Sub
+
+	''' <summary>
+	''' Initializes a new instance of the RefMfgOrderStsCollection class.
+	''' </summary>
+	Public Sub New()
+		MyBase.new()
+	End Sub
+
+	''' <summary>
+	''' Returns a reference to the DataManager associated with this collection
+	''' </summary>
+	Public ReadOnly Property DataManager() As DataManager
+		Get
+			Return m_DataManager
+		End Get
+	End Property
+
+#End Region
+
+#Region " Collection methods and properties "
+
+	''' <summary>
+	''' Handles the adding of a new item to the collection
+	''' </summary>
+	Protected Overrides Function AddNewCore() As Object
+		' Rows added through data binding get a fresh GUID and defaults, the same as
+		' NewRefMfgOrderSts().
+		Return NewRefMfgOrderSts()
+	End Function
+
+	''' <summary>
+	''' Return a new instance of RefMfgOrderSts
+	''' </summary>
+	Public Function NewRefMfgOrderSts() As RefMfgOrderSts
+		Return NewRefMfgOrderSts(True)
+	End Function
+
+	''' <summary>
+	''' Return a new instance of RefMfgOrderSts
+	''' </summary>
+	Public Function NewRefMfgOrderSts(ByVal LoadDefaults As Boolean) As RefMfgOrderSts
+		Dim thisRefMfgOrderSts As New RefMfgOrderSts
+		' ParentList is set before the row enters the list. With LoadDefaults False the GUID stays
+		' unset, so the caller must fill it from a DTO.
+		thisRefMfgOrderSts.ParentList = Me
+		If LoadDefaults Then
+			thisRefMfgOrderSts.DtoGUID = System.Guid.NewGuid
+			thisRefMfgOrderSts.LoadDefaults()
+		End If
+		MyBase.Add(thisRefMfgOrderSts)
+		Return thisRefMfgOrderSts
+	End Function
+
+	''' <summary>
+	''' Returns reference to query helper
+	''' </summary>
+	Public ReadOnly Property Query() As PosCommon.RefMfgOrderStsQueryHelper
+		Get
+			Return m_QueryHelper
+		End Get
+	End Property
+
+	''' <summary>
+	''' Defines query order (see internal QueryHelper for filtering).
+	''' </summary>
+	Public Property OrderbyField() As String
+		Get
+			Return m_OrderByField
+		End Get
+		Set(ByVal value As String)
+			m_OrderByField = value
+		End Set
+	End Property
+
+	''' <summary>
+	''' Loads the collection with a restricted query.
+	''' <remarks>
+	''' Default order is DtoGuidentifier.  Default limit is all rows.  Default filter is defined by process.
+	''' </remarks>
+	''' </summary>
+	Public Sub LoadDataUsingQuery()
+		' clear the current list incase there was stuff there before
+		ClearItems()
+
+		' Rows are created without defaults because each DTO brings its own GUID and values.
+		For Each dto As PosCommon.dtoRefMfgOrderSts In m_DataManager.DataService.GetRefMfgOrderStss(m_QueryHelper.DataQuery, m_DataManager.UserAuth)
+			NewRefMfgOrderSts(False).LoadDataFromDto(dto)
+		Next
+	End Sub
+
+	''' <summary>
+	''' Loads the collection with all of the RefMfgOrderSts belonging to a RefMfgOrderSts id
+	''' <remarks>
+	''' For performance reasons, particular attention is paid to not loading all
+	''' child structures, instead only loading them as needed and building the connection.
+	''' </remarks>
+	''' </summary>
+	Public Overrides Sub LoadDataWithDetails(ByVal Id As String)
+		' clear the current list incase there was stuff there before
+		ClearItems()
+
+		' The list is replaced, not merged, with whatever the service returns for this id.
+		For Each dto As PosCommon.dtoRefMfgOrderSts In m_DataManager.DataService.GetRefMfgOrderStsWithDetails(Id, m_DataManager.UserAuth)
+			NewRefMfgOrderSts(False).LoadDataFromDto(dto)
+		Next
+	End Sub
+
+	''' <summary>
+	''' Creates a collection of dto objects and calls the service to update the database.
+	''' </summary>
+	Public Overrides Sub Update()
+		'create an array of dto structures to send to the data service
+		Dim dtoList As New List(Of PosCommon.dtoRefMfgOrderSts)
+		' Changed or inserted rows and pending deletions go in one array, so the reply covers all
+		' three kinds.
+		dtoList.AddRange(Me.Where(Function(s) (s.HasChanges Or s.IsInserted)).Select(Function(s) s.GetDto))
+		dtoList.AddRange((From dBo In DeletedItems Select dBo.GetDto))
+		Dim emitterService As EmitterDataService = m_DataManager.EmitterDataService
+		Dim results() As PosCommon.dtoRefMfgOrderSts
+		' When an emitter service is present it is used instead of the WCF client.
+		If emitterService IsNot Nothing Then
+			results = emitterService.UpdateRefMfgOrderStss(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+		Else
+			Dim client As PosBeServiceClient = m_DataManager.DataService
+			results = client.UpdateRefMfgOrderStss(dtoList.ToArray, m_DataManager.UserAuth)
+			client.Close()
+		End If
+		' Merging the reply writes the service's values back onto rows matched by GUID.
+		MergeDtos(results)
+	End Sub
+
+	''' <summary>
+	''' Handles the response from the web service.
+	''' </summary>
+	Public Sub MergeDtos(ByVal dtoList() As PosCommon.dtoRefMfgOrderSts)
+		For Each dto As PosCommon.dtoRefMfgOrderSts In dtoList
+			With dto
+				' A deleted DTO only clears its entry from DeletedItems. A non-deleted DTO whose
+				' GUID is not in the list is appended as a new row.
+				If .IsDeleted Then
+					RemoveDeletedItemFromCollectionByGUID(.DtoGUID)
+				Else
+					GetMatchingOrNewMemberByGUID(.DtoGUID).LoadDataFromDto(dto)
+				End If
+			End With
+		Next
+	End Sub
+
+	''' <summary>
+	''' Returns a reference to the RefMfgOrderSts if it exists in the RefMfgOrderStsCollection otherwise it will create a 
+	''' new RefMfgOrderSts and add it to the list.
+	''' </summary>
+	''' <param name="g">The GUID to search for</param>
+	''' <returns>A RefMfgOrderSts</returns>
+	Public Function GetMatchingOrNewMemberByGUID(ByVal g As System.Guid) As RefMfgOrderSts
+		Dim thisRefMfgOrderSts As RefMfgOrderSts = Nothing
+
+		'This routine takes advantage of Linq query.
+		Dim query = From s In Me
+					Where s.DtoGUID = g
+					Select s
+
+		'If we have a list, return the member of it.
+		If Not query Is Nothing AndAlso query.Count > 0 Then
+			thisRefMfgOrderSts = query(0)
+		Else
+			thisRefMfgOrderSts = NewRefMfgOrderSts(False)
+		End If
+
+		Return thisRefMfgOrderSts
+	End Function
+
+	Private Sub RemoveDeletedItemFromCollectionByGUID(ByVal g As System.Guid)
+		' Stops after one removal, so with duplicate GUIDs only the entry at the highest index is
+		' removed.
+		For i As Integer = DeletedItems.Count - 1 To 0 Step -1
+			If DeletedItems(i).DtoGUID = g Then
+				DeletedItems.RemoveAt(i)
+				Return
+			End If
+		Next
+	End Sub
+
+	''' <summary>
+	''' Creates a copy of the RefMfgOrderSts collection.
+	''' </summary>
+	''' <returns>A RefMfgOrderStsCollection</returns>
+	''' <remarks>
+	''' This method should be used in SaveConfirmation cases only and relies upon
+	''' the clone elements to raise property changed events in order to force
+	''' the save operation.
+	''' </remarks>
+	Public Function GetClone() As RefMfgOrderStsCollection
+		Dim clone As New RefMfgOrderStsCollection(m_DataManager)
+
+		' Items go in through Add rather than NewRefMfgOrderSts, so this method sets no ParentList
+		' or GUID, and DeletedItems is not copied.
+		For Each RefMfgOrderStsItem As RefMfgOrderSts In Me
+			clone.Add(RefMfgOrderStsItem.GetClone)
+		Next
+
+		Return clone
+	End Function
+
+#End Region
+
+End Class

@@ -1,0 +1,162 @@
+Imports System.ComponentModel
+Imports GalriVik
+Imports PosCommon
+
+Public Class RefSaleDtlCollection
+  Inherits BindingListView(Of RefSaleDtl)
+
+  Private m_QueryHelper As New PosCommon.RefSaleDtlQueryHelper
+  Private m_OrderByField As String = ""
+  Private m_DataManager As DataManager
+
+
+  Public Sub New(dm As DataManager)
+    m_DataManager = dm
+  End Sub
+
+  Public Sub New()
+
+  End Sub
+
+  Public ReadOnly Property DataManager As DataManager
+    Get
+      Return m_DataManager
+    End Get
+  End Property
+
+
+  Protected Overrides Function AddNewCore() As Object
+    Return NewRefSaleDtl()
+  End Function
+
+  Public Function NewRefSaleDtl() As RefSaleDtl
+    Return NewRefSaleDtl(True)
+  End Function
+
+  Public Function NewRefSaleDtl(LoadDefaults As Boolean) As RefSaleDtl
+    Dim lnRefSaleDtl As New RefSaleDtl()
+    lnRefSaleDtl.ParentList = Me
+    If LoadDefaults = True Then
+      lnRefSaleDtl.DtoGUID = Guid.NewGuid
+      lnRefSaleDtl.LoadDefaults()
+    End If
+    Me.Add(lnRefSaleDtl)
+    Return lnRefSaleDtl
+  End Function
+
+
+  Public ReadOnly Property Query As PosCommon.RefSaleDtlQueryHelper
+    Get
+      Return m_QueryHelper
+    End Get
+  End Property
+
+  Public Property OrderbyField As String
+    Get
+      Return m_OrderByField
+    End Get
+    Set(ByVal value As String)
+      m_OrderByField = value
+    End Set
+
+  End Property
+
+  ''' <summary>
+  ''' Makes a call to the Data Tier to Load a Collection of Objects.
+  ''' </summary>
+  Public Sub LoadDataUsingQuery()
+    Me.ClearItems()
+    Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+    Dim dtos() As dtoRefSaleDtl
+    If eds IsNot Nothing Then
+      dtos = eds.GetRefSaleDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth).ToArray()
+    Else
+      With m_DataManager.DataService
+        dtos = .GetRefSaleDtls(Me.Query.DataQuery, Me.m_DataManager.UserAuth)
+        .Close()
+      End With
+    End If
+
+    ' Load the Data Objects from the Data Transfer Objects.
+    For Each lnDto As dtoRefSaleDtl In dtos
+      Me.NewRefSaleDtl(False).LoadDataFromDto(lnDto)
+    Next
+  End Sub
+
+  Public Overrides Sub LoadDataWithDetails(Id As String)
+    Me.ClearItems()
+    Dim dtos() As dtoRefSaleDtl
+    With m_DataManager.DataService
+      dtos = .GetRefSaleDtlWithDetails(CInt(Id), Me.m_DataManager.UserAuth)
+      .Close()
+    End With
+
+    ' Load the Data Objects from the Data Transfer Objects.
+    For Each lnDto As dtoRefSaleDtl In dtos
+      Me.NewRefSaleDtl(False).LoadDataFromDto(lnDto)
+    Next
+  End Sub
+
+
+  Public Overrides Sub Update()
+    ' Create a list of just those who have Changes, including both updates and deletes.
+    Dim lnChangeList As New List(Of dtoRefSaleDtl)
+    lnChangeList.AddRange(Me.Where(Function(s) s.HasChanges Or s.IsInserted).Select(Function(s) s.GetDto))
+    lnChangeList.AddRange(Me.DeletedItems.Select(Function(dBo) dBo.GetDto))
+
+    Dim updatedTickets() As dtoRefSaleDtl
+    Dim eds As EmitterDataService = m_DataManager.EmitterDataService
+    If eds IsNot Nothing Then
+      updatedTickets = eds.UpdateRefSaleDtls(lnChangeList.ToArray, Me.m_DataManager.UserAuth).ToArray()
+    Else
+      With m_DataManager.DataService
+        updatedTickets = .UpdateRefSaleDtls(lnChangeList.ToArray, Me.m_DataManager.UserAuth)
+        .Close()
+      End With
+    End If
+
+    ' Update and remove any deleted members.
+    MergeDtos(updatedTickets)
+  End Sub
+
+  Public Sub MergeDtos(dtoList() As dtoRefSaleDtl)
+    For Each lnTktDto As dtoRefSaleDtl In dtoList
+      With lnTktDto
+        If .IsDeleted Then
+          RemoveDeletedItemFromCollectionByGUID(.DtoGUID)
+        Else
+          Me.GetMatchingOrNewMemberByGUID(.DtoGUID).LoadDataFromDto(lnTktDto)
+        End If
+      End With
+    Next
+  End Sub
+
+  Public Function GetMatchingOrNewMemberByGUID(g As Guid) As RefSaleDtl
+    Dim lnMbr As RefSaleDtl = Nothing
+    Dim un = (From s In Me Where s.DtoGUID = g Select s)
+    If un IsNot Nothing AndAlso un.Count > 0 Then
+      lnMbr = un.ElementAtOrDefault(0)
+    Else
+      lnMbr = Me.NewRefSaleDtl(False)
+    End If
+    Return lnMbr
+  End Function
+
+  Private Sub RemoveDeletedItemFromCollectionByGUID(g As Guid)
+    For i = Me.DeletedItems.Count - 1 To 0 Step -1
+      If Me.DeletedItems.Item(i).DtoGUID = g Then
+        Me.DeletedItems.RemoveAt(i)
+        Exit For
+      End If
+    Next
+  End Sub
+
+  Public Function GetClone() As RefSaleDtlCollection
+    Dim lnCollection As New RefSaleDtlCollection(m_DataManager)
+    For Each mbr As RefSaleDtl In Me
+      lnCollection.Add(mbr.GetClone)
+    Next
+    Return lnCollection
+  End Function
+
+End Class

@@ -1,0 +1,147 @@
+Public Class V_AccountingMfgWorkOrderCollection
+  Inherits GalriVik.BindingListView(Of V_AccountingMfgWorkOrder)
+  Private m_QueryHelper As New PosCommon.V_AccountingMfgWorkOrderQueryHelper
+  Private m_OrderByField As String = ""
+  Private m_DataManager As DataManager
+  'SPECIAL CASE CONSTRUCTORS-----------------------------------------------------------------------------------------------------
+  'Special case constructor to pass reference to DMgr
+  Public Sub New(ByVal dm As DataManager)
+    m_DataManager = dm
+  End Sub
+  Public Sub New()
+  End Sub
+  'FIELDS------------------------------------------------------------------------------------------------------------------------------
+  Public ReadOnly Property DataManager As DataManager
+    Get
+      Return m_DataManager
+    End Get
+  End Property
+  'NEW MEMBER CREATION-----------------------------------------------------------------------------------------------------------------
+  Protected Overloads Overrides Function AddNewCore() As Object
+    ' Rows added via data binding receive a fresh GUID and defaults.
+    Return Me.NewV_AccountingMfgWorkOrder()
+  End Function
+  Public Function NewV_AccountingMfgWorkOrder() As V_AccountingMfgWorkOrder
+    Return Me.NewV_AccountingMfgWorkOrder(True)
+  End Function
+  Public Function NewV_AccountingMfgWorkOrder(ByVal LoadDefaults As Boolean) As V_AccountingMfgWorkOrder
+    Dim ninst As New V_AccountingMfgWorkOrder
+    ninst.ParentList = Me
+    If LoadDefaults Then
+      ninst.DtoGUID = System.Guid.NewGuid()
+      ninst.LoadDefaults()
+    End If
+    Me.Add(ninst)
+    Return ninst
+  End Function
+  'QUERYING METHODS-------------------------------------------------------------------------------------------------------------------
+  Public ReadOnly Property Query As PosCommon.V_AccountingMfgWorkOrderQueryHelper
+    Get
+      Return m_QueryHelper
+    End Get
+  End Property
+  Public Property OrderbyField As String
+    Get
+      Return m_OrderByField
+    End Get
+    Set(value As String)
+      m_OrderByField = value
+    End Set
+  End Property
+  ''' <summary>
+  ''' Works only after the DataManager constructor; with the parameterless one m_DataManager is
+  ''' Nothing and this throws. Update has the same requirement.
+  ''' </summary>
+  Public Sub LoadDataUsingQuery()
+    ' Clearing first makes a reload replace the contents, not append.
+    MyBase.ClearItems()
+    ' The emitter service takes precedence. Otherwise With reads DataService once, so Close acts
+    ' on the instance that served the call.
+    Dim ds = m_DataManager.EmitterDataService
+    Dim dtoList As PosCommon.dtoV_AccountingMfgWorkOrder()
+    If ds IsNot Nothing Then
+      dtoList = ds.GetV_AccountingMfgWorkOrders(Me.Query.DataQuery, m_DataManager.UserAuth).ToArray()
+    Else
+      With m_DataManager.DataService
+        dtoList = .GetV_AccountingMfgWorkOrders(Me.Query.DataQuery, m_DataManager.UserAuth)
+        .Close()
+      End With
+    End If
+    For Each dto In dtoList
+      Me.NewV_AccountingMfgWorkOrder(False).LoadDataFromDto(dto)
+    Next
+  End Sub
+  '-----------------------------------------------------------------------------------------------------------------------------------
+  'UPDATE METHODS------------
+  Public Overrides Sub Update()
+    Dim l As New List(Of PosCommon.dtoV_AccountingMfgWorkOrder)
+    'Collect data from modified business objects
+    l.AddRange((From s As V_AccountingMfgWorkOrder In Me Where (s.HasChanges Or s.IsInserted) Select s.GetDto))
+    l.AddRange((From dBo As V_AccountingMfgWorkOrder In MyBase.DeletedItems Select dBo.GetDto))
+    'Delegate CRUD operations to server
+    Dim ds = m_DataManager.EmitterDataService
+    Dim UpdatedData As PosCommon.dtoV_AccountingMfgWorkOrder()
+    If ds IsNot Nothing Then
+      UpdatedData = ds.UpdateV_AccountingMfgWorkOrders(l.ToArray(), m_DataManager.UserAuth).ToArray()
+    Else
+      With m_DataManager.DataService
+        UpdatedData = .UpdateV_AccountingMfgWorkOrders(l.ToArray(), m_DataManager.UserAuth)
+        .Close()
+      End With
+    End If
+    'Synchonize in-memory members with representations returned from db
+    Me.MergeDtos(UpdatedData)
+  End Sub
+  'DATA MERGE METHOD---------------------------------------------------------------
+  'Syncs members in-memory with passed dto(s), adds new, deletes obsolete
+  Public Overloads Sub MergeDtos(ByVal dtoList As PosCommon.dtoV_AccountingMfgWorkOrder())
+    'Iterate through dtoList
+    For Each dto In dtoList
+      With dto
+        'Delete any members marked for deletion
+        If .IsDeleted Then
+          Me.RemoveDeletedItemFromCollectionByGUID(.DtoGUID)
+          Continue For
+        End If
+        'Sync any returned members with in-memory member, add if new
+        Me.GetMatchingOrNewMemberByGUID(.DtoGUID).LoadDataFromDto(dto)
+      End With
+    Next
+  End Sub
+  'MATCHING METHOD---------------------------------------------------------------------
+  'Returns a reference to local member matching the passed guid
+  'if none found, adds member to list and returns reference.
+  Public Function GetMatchingOrNewMemberByGUID(ByVal g As System.Guid) As V_AccountingMfgWorkOrder
+    Dim ninst As V_AccountingMfgWorkOrder = Nothing
+    ' Every call scans the full list: 200 dtos merged into 1,000 members may cost 200,000
+    ' comparisons. Duplicate GUIDs resolve to the first member in list order.
+    Dim q = From s As V_AccountingMfgWorkOrder In Me Where s.DtoGUID = g Select s
+    If q IsNot Nothing AndAlso q.Count > 0 Then
+      ninst = q(0)
+    Else 'no match, create one.
+      ' No GUID or defaults are assigned here; the caller loads the member from the dto.
+      ninst = NewV_AccountingMfgWorkOrder(False)
+    End If
+    Return ninst
+  End Function
+  'ADDITIONAL COLLECTION METHODS----------------------------------------------------------------------
+  'Member replacement helper method
+  Private Sub RemoveDeletedItemFromCollectionByGUID(ByVal g As Guid)
+    ' Removes just the last entry matching the GUID.
+    For i = (MyBase.DeletedItems.Count - 1) To 0 Step -1
+      If MyBase.DeletedItems(i).DtoGUID = g Then
+        MyBase.DeletedItems.RemoveAt(i)
+        Exit Sub
+      End If
+    Next
+  End Sub
+  'Clone
+  Public Function GetClone() As V_AccountingMfgWorkOrderCollection
+    ' The clone shares the DataManager, not the query helper, order field or pending deletes.
+    Dim nlist As New V_AccountingMfgWorkOrderCollection(m_DataManager)
+    For Each dbo As V_AccountingMfgWorkOrder In Me
+      nlist.Add(dbo.GetClone)
+    Next
+    Return nlist
+  End Function
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class V_WarehouseLocationCollection
+
+End Class

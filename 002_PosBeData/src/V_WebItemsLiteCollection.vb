@@ -1,0 +1,182 @@
+Imports PosCommon
+
+''' <summary>
+''' Bindable list of V_WebItemsLite records. Members removed from the list wait in DeletedItems
+''' until Update sends them and the service returns them as deleted.
+''' </summary>
+Public Class V_WebItemsLiteCollection
+    Inherits GalriVik.BindingListView(Of V_WebItemsLite)
+
+    Private m_QueryHelper As New V_WebItemsLiteQueryHelper
+    Private m_OrderByField As String = ""
+    Private m_DataManager As DataManager
+
+    Sub New(ByVal dm As DataManager)
+        m_DataManager = dm
+    End Sub
+
+    ''' <summary>
+    ''' Leaves m_DataManager as Nothing, so loading or updating on such an instance throws a
+    ''' NullReferenceException.
+    ''' </summary>
+    Sub New()
+        ' leave blank
+    End Sub
+    Public ReadOnly Property DataManager As DataManager
+        Get
+            Return m_DataManager
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Rows added through data binding get a fresh GUID and defaults, the same as
+    ''' NewV_WebItemsLite().
+    ''' </summary>
+    Protected Overrides Function AddNewCore() As Object
+        Return NewV_WebItemsLite()
+    End Function
+
+    Public Function NewV_WebItemsLite() As V_WebItemsLite
+        Return NewV_WebItemsLite(True)
+    End Function
+
+    ''' <summary>
+    ''' Pass False when the values will come from a dto, which carries its own DtoGUID. The
+    ''' member is appended to the list either way.
+    ''' </summary>
+    Public Function NewV_WebItemsLite(ByVal LoadDefaults As Boolean) As V_WebItemsLite
+        Dim member As New V_WebItemsLite()
+        member.ParentList = Me
+        If LoadDefaults Then
+            member.DtoGUID = System.Guid.NewGuid()
+            member.LoadDefaults()
+        End If
+
+        Me.Add(member)
+
+        Return member
+    End Function
+
+    Public ReadOnly Property Query As V_WebItemsLiteQueryHelper
+        Get
+            Return m_QueryHelper
+        End Get
+    End Property
+
+    Public Property OrderbyField As String
+        Get
+            Return m_OrderByField
+        End Get
+        Set(ByVal value As String)
+            m_OrderByField = value
+        End Set
+    End Property
+
+    Public Sub LoadDataUsingQuery()
+        ' Clears first so the results replace the current rows instead of being appended to
+        ' them.
+        ClearItems()
+        Dim emitDataService As EmitterDataService = m_DataManager.EmitterDataService
+        Dim dtoList() As dtoV_WebItemsLite
+        ' The emitter service, when present, is used instead of the service client, which is
+        ' closed after this one call.
+        If emitDataService IsNot Nothing Then
+            dtoList = emitDataService.GetV_WebItemsLites(Query.DataQuery, m_DataManager.UserAuth).ToArray
+        Else
+            Dim dService As PosBeServiceClient = m_DataManager.DataService
+            dtoList = dService.GetV_WebItemsLites(Query.DataQuery, m_DataManager.UserAuth)
+            dService.Close()
+        End If
+        For Each dto In dtoList
+            NewV_WebItemsLite(False).LoadDataFromDto(dto)
+        Next
+    End Sub
+
+    Public Overrides Sub LoadDataWithDetails(ByVal Id As System.Decimal)
+        ClearItems()
+        Dim emitDataService As EmitterDataService = m_DataManager.EmitterDataService
+        Dim dtoList() As dtoV_WebItemsLite
+        If emitDataService IsNot Nothing Then
+            dtoList = emitDataService.GetV_WebItemsLiteWithDetails(Id, m_DataManager.UserAuth).ToArray
+        Else
+            Dim dService As PosBeServiceClient = m_DataManager.DataService
+            dtoList = dService.GetV_WebItemsLiteWithDetails(Id, m_DataManager.UserAuth)
+            dService.Close()
+        End If
+        For Each dto In dtoList
+            NewV_WebItemsLite(False).LoadDataFromDto(dto)
+        Next
+    End Sub
+
+    Public Overrides Sub Update()
+        Dim dtoList As New List(Of dtoV_WebItemsLite)
+        ' Only inserted or changed members are sent, together with everything in DeletedItems,
+        ' in one batch.
+        dtoList.AddRange((From s As V_WebItemsLite In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
+        dtoList.AddRange((From dBo As V_WebItemsLite In DeletedItems Select dBo.GetDto))
+        Dim emitDataService As EmitterDataService = m_DataManager.EmitterDataService
+        Dim dtos() As dtoV_WebItemsLite
+        If emitDataService IsNot Nothing Then
+            dtos = emitDataService.UpdateV_WebItemsLites(dtoList.ToArray, m_DataManager.UserAuth).ToArray
+        Else
+            Dim dService As PosBeServiceClient = m_DataManager.DataService
+            dtos = dService.UpdateV_WebItemsLites(dtoList.ToArray, m_DataManager.UserAuth)
+            dService.Close()
+        End If
+        ' Returned dtos are matched back by DtoGUID. A GUID that matches no member is added as
+        ' a new row.
+        MergeDtos(dtos)
+    End Sub
+
+    Public Sub MergeDtos(ByVal dtoList() As dtoV_WebItemsLite)
+        For Each dto In dtoList
+            With dto
+                ' A deleted dto only clears its pending entry from DeletedItems.
+                If .IsDeleted Then
+                    RemoveDeletedItemFromCollectionByGUID(.DtoGUID)
+                Else
+                    Me.GetMatchingOrNewMemberByGUID(.DtoGUID).LoadDataFromDto(dto)
+                End If
+            End With
+        Next
+    End Sub
+
+    Public Function GetMatchingOrNewMemberByGUID(ByVal g As Guid) As V_WebItemsLite
+        Dim result As V_WebItemsLite = Nothing
+        ' If GUIDs repeat, the first match wins. If none match, a member without defaults is
+        ' appended.
+        Dim matches As IEnumerable(Of V_WebItemsLite) = (From s As V_WebItemsLite In Me Where s.DtoGUID = g Select s)
+        If matches IsNot Nothing AndAlso matches.Count > 0 Then
+            result = matches(0)
+        Else
+            result = NewV_WebItemsLite(False)
+        End If
+        Return result
+    End Function
+
+    Private Sub RemoveDeletedItemFromCollectionByGUID(ByVal g As Guid)
+        ' Walks backwards and stops at the first hit, so at most one entry is removed per
+        ' call.
+        For i As Integer = DeletedItems.Count - 1 To 0 Step -1
+            With DeletedItems(i)
+                If .DtoGUID = g Then
+                    DeletedItems.RemoveAt(i)
+                    Exit For
+                End If
+            End With
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The clone shares the same DataManager but copies neither DeletedItems, Query nor
+    ''' OrderbyField, so pending deletions stay with the original.
+    ''' </summary>
+    Public Function GetClone() As V_WebItemsLiteCollection
+        Dim newCol As New V_WebItemsLiteCollection(m_DataManager)
+        For Each bo In Me
+            newCol.Add(bo.GetClone)
+        Next
+        Return newCol
+    End Function
+
+End Class

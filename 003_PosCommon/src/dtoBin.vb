@@ -1,0 +1,170 @@
+Option Strict Off
+
+''' <summary>
+''' Serializable, so every private field is written by name. Changing a field's name or type alters
+''' the serialized shape.
+''' </summary>
+<Serializable()> _
+Public Class dtoBin
+
+#Region " Private Members "
+
+	Private m_Bin_ID As Decimal?
+	Private m_Name_TX As String
+	Private m_Creat_DT As Date?
+	Private m_Mod_DT As Date?
+	Private m_Creat_BY As String
+	Private m_Mod_BY As String
+	Private m_Activ_YN As String
+	Private m_Ref_Bin_Type_CD As String
+	Private m_OriginalMod_DT As Date?
+
+#End Region
+
+#Region " State Properties "
+
+	''' <summary>
+	''' No setter in this class changes these flags. Callers set them after editing the bin.
+	''' </summary>
+	Private m_DtoGUID As Guid
+	Private m_IsInserted As Boolean
+	Private m_HasChanges As Boolean
+	Private m_IsDeleted As Boolean
+
+#End Region
+
+#Region " Public Properties "
+
+#Region " State Properties "
+
+	''' <summary>
+	''' Not generated here. It keeps its default until a caller assigns one.
+	''' </summary>
+	Public Property DtoGUID As Guid
+		Get
+			Return m_DtoGUID
+		End Get
+		Set(value As Guid)
+			m_DtoGUID = value
+		End Set
+	End Property
+
+	Public Property IsInserted() As Boolean
+		Get
+			Return m_IsInserted
+		End Get
+		Set(ByVal Value As Boolean)
+			m_IsInserted = Value
+		End Set
+	End Property
+
+	Public Property HasChanges() As Boolean
+		Get
+			Return m_HasChanges
+		End Get
+		Set(ByVal Value As Boolean)
+			m_HasChanges = Value
+		End Set
+	End Property
+
+	Public Property IsDeleted() As Boolean
+		Get
+			Return m_IsDeleted
+		End Get
+		Set(ByVal Value As Boolean)
+			m_IsDeleted = Value
+		End Set
+	End Property
+
+#End Region
+
+	Public Property Bin_ID() As Decimal?
+		Get
+			Return m_Bin_ID
+		End Get
+		Set(ByVal Value As Decimal?)
+			m_Bin_ID = Value
+		End Set
+	End Property
+
+	Public Property Name_TX() As String
+		Get
+			Return m_Name_TX
+		End Get
+		Set(ByVal Value As String)
+			m_Name_TX = Value
+		End Set
+	End Property
+
+	Public Property Creat_DT() As Date?
+		Get
+			Return m_Creat_DT
+		End Get
+		Set(ByVal Value As Date?)
+			m_Creat_DT = Value
+		End Set
+	End Property
+
+	Public Property Mod_DT() As Date?
+		Get
+			Return m_Mod_DT
+		End Get
+		Set(ByVal Value As Date?)
+			m_Mod_DT = Value
+		End Set
+	End Property
+
+	Public Property Creat_BY() As String
+		Get
+			Return m_Creat_BY
+		End Get
+		Set(ByVal Value As String)
+			m_Creat_BY = Value
+		End Set
+	End Property
+
+	Public Property Mod_BY() As String
+		Get
+			Return m_Mod_BY
+		End Get
+		Set(ByVal Value As String)
+			m_Mod_BY = Value
+		End Set
+	End Property
+
+	Public Property Activ_YN() As String
+		Get
+			Return m_Activ_YN
+		End Get
+		Set(ByVal Value As String)
+			m_Activ_YN = Value
+		End Set
+	End Property
+
+	''' <summary>
+	''' Stored as given, with no check against any list of types.
+	''' </summary>
+	Public Property Ref_Bin_Type_CD() As String
+		Get
+			Return m_Ref_Bin_Type_CD
+		End Get
+		Set(ByVal Value As String)
+			m_Ref_Bin_Type_CD = Value
+		End Set
+	End Property
+
+	''' <summary>
+	''' Independent of Mod_DT. Setting Mod_DT leaves this value unchanged.
+	''' </summary>
+	Public Property OriginalMod_DT() As Date?
+		Get
+			Return m_OriginalMod_DT
+		End Get
+		Set(ByVal Value As Date?)
+			m_OriginalMod_DT = Value
+		End Set
+	End Property
+
+#End Region
+
+End Class

@@ -1,0 +1,174 @@
+''' <summary>
+''' Same shape as the other dropdown lists but a distinct type, so instances are not interchangeable
+''' with another list. There is no constructor and there are no checks. Text and dates start as
+''' Nothing and markers as False. Private fields serialize by name.
+''' </summary>
+<Serializable()> _
+    Public Class dtorefCustomUserDropdown14
+
+
+#Region "Control Items"
+
+        ''' <summary>
+        ''' Not generated here; the caller assigns it.
+        ''' </summary>
+        Private m_DtoGUID As Guid             'WinControl: N/A
+
+        Public Property DtoGUID() As Guid
+            Get
+                Return Me.m_DtoGUID
+            End Get
+
+            Set(ByVal Value As Guid)
+                Me.m_DtoGUID = Value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The three markers are independent, so all can be True together.
+        ''' </summary>
+        Private m_IsInserted As Boolean       'WinControl: N/A
+
+        Public Property IsInserted() As Boolean
+            Get
+                Return Me.m_IsInserted
+            End Get
+
+            Set(ByVal Value As Boolean)
+                Me.m_IsInserted = Value
+            End Set
+        End Property
+
+        Private m_HasChanges As Boolean       'WinControl: N/A
+
+        Public Property HasChanges() As Boolean
+            Get
+                Return Me.m_HasChanges
+            End Get
+
+            Set(ByVal Value As Boolean)
+                Me.m_HasChanges = Value
+            End Set
+        End Property
+
+        Private m_IsDeleted As Boolean        'WinControl: N/A
+
+        Public Property IsDeleted() As Boolean
+            Get
+                Return Me.m_IsDeleted
+            End Get
+
+            Set(ByVal Value As Boolean)
+                Me.m_IsDeleted = Value
+            End Set
+        End Property
+
+#End Region
+
+        ''' <summary>
+        ''' Kept exactly as passed in, with no trimming or case change.
+        ''' </summary>
+        Private m_Ref_Custom_User_Dropdown_14_CD As String            'WinControl: N/A
+
+        Public Property Ref_Custom_User_Dropdown_14_CD() As String
+            Get
+                Return Me.m_Ref_Custom_User_Dropdown_14_CD
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Ref_Custom_User_Dropdown_14_CD = Value
+            End Set
+        End Property
+
+        Private m_Name_TX As String                     'WinControl: N/A
+
+        Public Property Name_TX() As String
+            Get
+                Return Me.m_Name_TX
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Name_TX = Value
+            End Set
+        End Property
+
+        Private m_Creat_DT As Date?            'WinControl: N/A
+
+        Public Property Creat_DT() As Date?
+            Get
+                Return Me.m_Creat_DT
+            End Get
+
+            Set(ByVal Value As Date?)
+                Me.m_Creat_DT = Value
+            End Set
+        End Property
+
+        Private m_Creat_BY As String           'WinControl: N/A
+
+        Public Property Creat_BY() As String
+            Get
+                Return Me.m_Creat_BY
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Creat_BY = Value
+            End Set
+        End Property
+
+        Private m_Mod_DT As Date?            'WinControl: N/A
+
+        Public Property Mod_DT() As Date?
+            Get
+                Return Me.m_Mod_DT
+            End Get
+
+            Set(ByVal Value As Date?)
+                Me.m_Mod_DT = Value
+            End Set
+        End Property
+
+        Private m_Mod_BY As String           'WinControl: N/A
+
+        Public Property Mod_BY() As String
+            Get
+                Return Me.m_Mod_BY
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Mod_BY = Value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The setter accepts any string, including Nothing.
+        ''' </summary>
+        Private m_Activ_YN As String            'WinControl: N/A
+
+        Public Property Activ_YN() As String
+            Get
+                Return Me.m_Activ_YN
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Activ_YN = Value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Kept apart from Mod_DT; setting one never updates the other.
+        ''' </summary>
+        Private m_OriginalMod_DT As Date?    'WinControl: N/A
+
+        Public Property OriginalMod_DT() As Date?
+            Get
+                Return m_OriginalMod_DT
+            End Get
+
+            Set(ByVal Value As Date?)
+                m_OriginalMod_DT = Value
+            End Set
+        End Property
+
+
+    End Class

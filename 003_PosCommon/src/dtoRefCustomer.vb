@@ -1,0 +1,175 @@
+''' <summary>
+''' Plain property bag with no constructor and no checks. Strings and dates begin as Nothing and the
+''' markers begin as False. Being Serializable, its private fields are written by name, so renaming
+''' one changes the serialized shape.
+''' </summary>
+<Serializable()> _
+    Public Class dtoRefCustomer
+
+
+#Region "Control Items"
+
+        ''' <summary>
+        ''' Assigned by the caller; nothing here generates it.
+        ''' </summary>
+        Private m_DtoGUID As Guid             'WinControl: N/A
+
+        Public Property DtoGUID() As Guid
+            Get
+                Return Me.m_DtoGUID
+            End Get
+
+            Set(ByVal Value As Guid)
+                Me.m_DtoGUID = Value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The three markers are independent. Setting one never resets another, so any mix of them
+        ''' can be True.
+        ''' </summary>
+        Private m_IsInserted As Boolean       'WinControl: N/A
+
+        Public Property IsInserted() As Boolean
+            Get
+                Return Me.m_IsInserted
+            End Get
+
+            Set(ByVal Value As Boolean)
+                Me.m_IsInserted = Value
+            End Set
+        End Property
+
+        Private m_HasChanges As Boolean       'WinControl: N/A
+
+        Public Property HasChanges() As Boolean
+            Get
+                Return Me.m_HasChanges
+            End Get
+
+            Set(ByVal Value As Boolean)
+                Me.m_HasChanges = Value
+            End Set
+        End Property
+
+        Private m_IsDeleted As Boolean        'WinControl: N/A
+
+        Public Property IsDeleted() As Boolean
+            Get
+                Return Me.m_IsDeleted
+            End Get
+
+            Set(ByVal Value As Boolean)
+                Me.m_IsDeleted = Value
+            End Set
+        End Property
+
+#End Region
+
+        ''' <summary>
+        ''' Kept exactly as passed in, with no trimming or case change.
+        ''' </summary>
+        Private m_Ref_Customer_CD As String            'WinControl: N/A
+
+        Public Property Ref_Customer_CD() As String
+            Get
+                Return Me.m_Ref_Customer_CD
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Ref_Customer_CD = Value
+            End Set
+        End Property
+
+        Private m_Name_TX As String                     'WinControl: N/A
+
+        Public Property Name_TX() As String
+            Get
+                Return Me.m_Name_TX
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Name_TX = Value
+            End Set
+        End Property
+
+        Private m_Creat_DT As Date?            'WinControl: N/A
+
+        Public Property Creat_DT() As Date?
+            Get
+                Return Me.m_Creat_DT
+            End Get
+
+            Set(ByVal Value As Date?)
+                Me.m_Creat_DT = Value
+            End Set
+        End Property
+
+        Private m_Creat_BY As String           'WinControl: N/A
+
+        Public Property Creat_BY() As String
+            Get
+                Return Me.m_Creat_BY
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Creat_BY = Value
+            End Set
+        End Property
+
+        Private m_Mod_DT As Date?            'WinControl: N/A
+
+        Public Property Mod_DT() As Date?
+            Get
+                Return Me.m_Mod_DT
+            End Get
+
+            Set(ByVal Value As Date?)
+                Me.m_Mod_DT = Value
+            End Set
+        End Property
+
+        Private m_Mod_BY As String           'WinControl: N/A
+
+        Public Property Mod_BY() As String
+            Get
+                Return Me.m_Mod_BY
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Mod_BY = Value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Held as text; the setter takes any string, Nothing included.
+        ''' </summary>
+        Private m_Activ_YN As String            'WinControl: N/A
+
+        Public Property Activ_YN() As String
+            Get
+                Return Me.m_Activ_YN
+            End Get
+
+            Set(ByVal Value As String)
+                Me.m_Activ_YN = Value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Separate from Mod_DT; setting either one never updates the other.
+        ''' </summary>
+        Private m_OriginalMod_DT As Date?    'WinControl: N/A
+
+        Public Property OriginalMod_DT() As Date?
+            Get
+                Return m_OriginalMod_DT
+            End Get
+
+            Set(ByVal Value As Date?)
+                m_OriginalMod_DT = Value
+            End Set
+        End Property
+
+
+    End Class

@@ -1,0 +1,192 @@
+Imports System
+
+''' <summary>
+''' Runtime serialization copies the private m_ fields, not the properties. Renaming or retyping a
+''' field breaks reading saved data. Every field must stay of a serializable type.
+''' </summary>
+<Serializable()> _
+Public Class dtoRefDiscountLevel
+
+
+#Region "Member Variables"
+
+    Private m_DtoGUID As Guid 'GUID
+    Private m_IsInserted As Boolean
+    Private m_HasChanges As Boolean
+    Private m_IsDeleted As Boolean
+    Private m_Ref_Discount_Level_ID As [Nullable](Of Decimal)
+    Private m_Name_TX As String
+    Private m_Discount_Amnt_NR As [Nullable](Of Decimal)
+    Private m_Ref_Discount_Type_CD As String
+    Private m_Creat_DT As Nullable(Of DateTime)
+    Private m_Creat_BY As String
+    Private m_Mod_DT As Nullable(Of DateTime)
+    Private m_Mod_BY As String
+    Private m_Activ_YN As String
+
+    Private m_OriginalMod_DT As Nullable(Of DateTime)
+
+
+#End Region
+#Region "Properties"
+    ''' <summary>
+    ''' Nothing in this class assigns the GUID. A new instance keeps the default Guid until a caller
+    ''' sets one.
+    ''' </summary>
+    Public Property DtoGUID() As Guid
+        Get
+            Return m_DtoGUID
+        End Get
+        Set(ByVal value As Guid)
+            m_DtoGUID = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' The flags are independent and unchecked. No setter here raises HasChanges.
+    ''' </summary>
+    Public Property IsInserted() As Boolean
+        Get
+            Return m_IsInserted
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsInserted = value
+        End Set
+    End Property
+    Public Property HasChanges() As Boolean
+        Get
+            Return m_HasChanges
+        End Get
+        Set(ByVal value As Boolean)
+            m_HasChanges = value
+        End Set
+    End Property
+    Public Property IsDeleted() As Boolean
+        Get
+            Return m_IsDeleted
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsDeleted = value
+        End Set
+    End Property
+
+
+    ''' <summary>
+    ''' The key is a nullable Decimal, not an integer type, and stays Nothing until set. Callers
+    ''' must allow for a record that has no key yet.
+    ''' </summary>
+    Public Property Ref_Discount_Level_ID() As [Nullable](Of Decimal)
+        Get
+            Return m_Ref_Discount_Level_ID
+        End Get
+        Set(value As [Nullable](Of Decimal))
+            m_Ref_Discount_Level_ID = value
+        End Set
+    End Property
+
+
+    Public Property Name_TX() As String
+        Get
+            Return m_Name_TX
+        End Get
+        Set(value As String)
+            m_Name_TX = value
+        End Set
+    End Property
+
+
+    ''' <summary>
+    ''' No range or sign check is made, so a negative or zero amount is stored as given.
+    ''' </summary>
+    Public Property Discount_Amnt_NR() As [Nullable](Of Decimal)
+        Get
+            Return m_Discount_Amnt_NR
+        End Get
+        Set(value As [Nullable](Of Decimal))
+            m_Discount_Amnt_NR = value
+        End Set
+    End Property
+
+
+    ''' <summary>
+    ''' Holds a code of the kind kept in dtoRefDiscountType.Ref_Discount_Type_CD. Nothing here
+    ''' checks that the code exists there.
+    ''' </summary>
+    Public Property Ref_Discount_Type_CD() As String
+        Get
+            Return m_Ref_Discount_Type_CD
+        End Get
+        Set(value As String)
+            m_Ref_Discount_Type_CD = value
+        End Set
+    End Property
+
+
+    Public Property Creat_DT() As Nullable(Of DateTime)
+        Get
+            Return m_Creat_DT
+        End Get
+        Set(value As Nullable(Of DateTime))
+            m_Creat_DT = value
+        End Set
+    End Property
+
+
+    Public Property Creat_BY() As String
+        Get
+            Return m_Creat_BY
+        End Get
+        Set(value As String)
+            m_Creat_BY = value
+        End Set
+    End Property
+
+
+    Public Property Mod_DT() As Nullable(Of DateTime)
+        Get
+            Return m_Mod_DT
+        End Get
+        Set(value As Nullable(Of DateTime))
+            m_Mod_DT = value
+        End Set
+    End Property
+
+
+    Public Property Mod_BY() As String
+        Get
+            Return m_Mod_BY
+        End Get
+        Set(value As String)
+            m_Mod_BY = value
+        End Set
+    End Property
+
+
+    ''' <summary>
+    ''' Held as a string and never validated; any text or Nothing is accepted.
+    ''' </summary>
+    Public Property Activ_YN() As String
+        Get
+            Return m_Activ_YN
+        End Get
+        Set(value As String)
+            m_Activ_YN = value
+        End Set
+    End Property
+
+
+    ''' <summary>
+    ''' Kept apart from Mod_DT. Setting Mod_DT leaves this value unchanged.
+    ''' </summary>
+    Public Property OriginalMod_DT As Nullable(Of DateTime)
+        Get
+            Return m_OriginalMod_DT
+        End Get
+        Set(value As Nullable(Of DateTime))
+            m_OriginalMod_DT = value
+        End Set
+    End Property
+#End Region
+
+
+
+End Class

@@ -1,0 +1,199 @@
+Imports System
+
+
+''' <summary>
+''' Serializable, so the private fields below are written by name. Renaming or retyping one breaks
+''' reading back data saved before the change.
+''' </summary>
+<Serializable()> _
+Public Class dtoRefNutritionFacts
+    ''' <summary>
+    ''' Nothing is accepted here. No setter in this class checks a value or supplies a default.
+    ''' </summary>
+    Private m_Ref_Nutrition_Facts_ID As System.Nullable(Of Decimal)
+    Private m_Name_TX As String
+    Private m_Invatron_CD As String
+    ''' <summary>
+    ''' This flag and Percentage_Value_YN are set on their own. Nothing stops both from holding Y,
+    ''' or either from holding a value other than Y or N.
+    ''' </summary>
+    Private m_Value_YN As String
+    Private m_Percentage_Value_YN As String
+    Private m_Unit_Of_Measure_TX As String
+    ''' <summary>
+    ''' No range check, so zero, a negative value or Nothing is stored as given.
+    ''' </summary>
+    Private m_Daily_NR As System.Nullable(Of Decimal)
+    ''' <summary>
+    ''' Despite the name this holds a Decimal, so comparing two values compares numbers. For
+    ''' example, 10 sorts after 9, not before it as text would.
+    ''' </summary>
+    Private m_Sort_Order_TX As System.Nullable(Of Decimal)
+    Private m_Creat_DT As System.Nullable(Of DateTime)
+    Private m_Creat_BY As String
+    Private m_Mod_DT As System.Nullable(Of DateTime)
+    Private m_Mod_BY As String
+    ''' <summary>
+    ''' A plain string with no check, so values other than Y and N are kept as given.
+    ''' </summary>
+    Private m_Activ_YN As String
+    ''' <summary>
+    ''' Separate from Mod_DT. Setting Mod_DT never updates this field, so the two match only when a
+    ''' caller copies one across.
+    ''' </summary>
+    Private m_OriginalMod_DT As System.Nullable(Of DateTime)
+
+    Private m_DtoGUID As System.Guid
+    ''' <summary>
+    ''' These three flags start False and never affect each other, so one record can be inserted,
+    ''' changed and deleted at once.
+    ''' </summary>
+    Private m_IsInserted As Boolean
+    Private m_HasChanges As Boolean
+    Private m_IsDeleted As Boolean
+    Public Property DtoGUID() As System.Guid
+        Get
+            Return m_DtoGUID
+        End Get
+        Set(ByVal value As System.Guid)
+            m_DtoGUID = value
+        End Set
+    End Property
+    Public Property IsInserted() As Boolean
+        Get
+            Return m_IsInserted
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsInserted = value
+        End Set
+    End Property
+    Public Property HasChanges() As Boolean
+        Get
+            Return m_HasChanges
+        End Get
+        Set(ByVal value As Boolean)
+            m_HasChanges = value
+        End Set
+    End Property
+    Public Property IsDeleted() As Boolean
+        Get
+            Return m_IsDeleted
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsDeleted = value
+        End Set
+    End Property
+    Public Property Ref_Nutrition_Facts_ID As System.Nullable(Of Decimal)
+        Get
+            Return m_Ref_Nutrition_Facts_ID
+        End Get
+        Set(value As System.Nullable(Of Decimal))
+            m_Ref_Nutrition_Facts_ID = value
+        End Set
+    End Property
+    Public Property Name_TX As String
+        Get
+            Return m_Name_TX
+        End Get
+        Set(value As String)
+            m_Name_TX = value
+        End Set
+    End Property
+    Public Property Invatron_CD As String
+        Get
+            Return m_Invatron_CD
+        End Get
+        Set(value As String)
+            m_Invatron_CD = value
+        End Set
+    End Property
+    Public Property Value_YN As String
+        Get
+            Return m_Value_YN
+        End Get
+        Set(value As String)
+            m_Value_YN = value
+        End Set
+    End Property
+    Public Property Percentage_Value_YN As String
+        Get
+            Return m_Percentage_Value_YN
+        End Get
+        Set(value As String)
+            m_Percentage_Value_YN = value
+        End Set
+    End Property
+    Public Property Unit_Of_Measure_TX As String
+        Get
+            Return m_Unit_Of_Measure_TX
+        End Get
+        Set(value As String)
+            m_Unit_Of_Measure_TX = value
+        End Set
+    End Property
+    Public Property Daily_NR As System.Nullable(Of Decimal)
+        Get
+            Return m_Daily_NR
+        End Get
+        Set(value As System.Nullable(Of Decimal))
+            m_Daily_NR = value
+        End Set
+    End Property
+    Public Property Sort_Order_TX As System.Nullable(Of Decimal)
+        Get
+            Return m_Sort_Order_TX
+        End Get
+        Set(value As System.Nullable(Of Decimal))
+            m_Sort_Order_TX = value
+        End Set
+    End Property
+    Public Property Creat_DT As System.Nullable(Of Date)
+        Get
+            Return m_Creat_DT
+        End Get
+        Set(value As System.Nullable(Of Date))
+            m_Creat_DT = value
+        End Set
+    End Property
+    Public Property Creat_BY As String
+        Get
+            Return m_Creat_BY
+        End Get
+        Set(value As String)
+            m_Creat_BY = value
+        End Set
+    End Property
+    Public Property Mod_DT As System.Nullable(Of Date)
+        Get
+            Return m_Mod_DT
+        End Get
+        Set(value As System.Nullable(Of Date))
+            m_Mod_DT = value
+        End Set
+    End Property
+    Public Property Mod_BY As String
+        Get
+            Return m_Mod_BY
+        End Get
+        Set(value As String)
+            m_Mod_BY = value
+        End Set
+    End Property
+    Public Property Activ_YN As String
+        Get
+            Return m_Activ_YN
+        End Get
+        Set(value As String)
+            m_Activ_YN = value
+        End Set
+    End Property
+    Public Property OriginalMod_DT() As System.Nullable(Of DateTime)
+        Get
+            Return m_OriginalMod_DT
+        End Get
+        Set(ByVal value As System.Nullable(Of DateTime))
+            m_OriginalMod_DT = value
+        End Set
+    End Property
+
+End Class

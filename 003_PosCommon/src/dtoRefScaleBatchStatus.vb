@@ -1,0 +1,156 @@
+'---------------------------------------------------------------------------------------
+' Module    : dtoRefScaleBatchStatus
+' DateTime  : 6/26/2006 11:36
+' Purpose   : DTO that represents ref_scale_batch_status table in DB
+'
+'---------------------------------------------------------------------------------------
+''' <summary>
+''' DTO that represents ref_scale_batch_status table in DB
+''' </summary>
+''' <history>
+''' 	6/26/2006	Created
+''' 	7/9/2008 - Added OriginalMod_DT field
+''' </history>
+<Serializable()> _
+Public Class dtoRefScaleBatchStatus
+
+    ''' <summary>
+    ''' Serializable means these private fields make up the serialized form. Keep their names stable
+    ''' so data serialized earlier still loads.
+    ''' </summary>
+    Private m_Ref_Batch_Status_CD As String
+    Private m_Name_TX As String
+    Private m_Creat_DT As Nullable(Of DateTime)
+    Private m_Creat_BY As String
+    Private m_Mod_DT As Nullable(Of DateTime)
+    Private m_Mod_BY As String
+    Private m_Activ_YN As String
+    ''' <summary>
+    ''' Separate from m_Mod_DT, so changing one never changes the other.
+    ''' </summary>
+    Private m_OriginalMod_DT As Nullable(Of DateTime)
+
+    ''' <summary>
+    ''' Nothing is assigned, so DtoGUID is identical across new instances until a caller sets it.
+    ''' </summary>
+    Public Sub New()
+        'default constructor
+    End Sub
+    Private m_DtoGUID As System.Guid
+    Public Property DtoGUID() As System.Guid
+        Get
+            Return m_DtoGUID
+        End Get
+        Set(ByVal value As System.Guid)
+            m_DtoGUID = value
+        End Set
+    End Property
+
+    Private m_IsInserted As Boolean
+    Public Property IsInserted() As Boolean
+        Get
+            Return m_IsInserted
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsInserted = value
+        End Set
+    End Property
+
+    Private m_HasChanges As Boolean
+    ''' <summary>
+    ''' No property setter here sets this. Callers must set it when they change a value.
+    ''' </summary>
+    Public Property HasChanges() As Boolean
+        Get
+            Return m_HasChanges
+        End Get
+        Set(ByVal value As Boolean)
+            m_HasChanges = value
+        End Set
+    End Property
+
+    Private m_IsDeleted As Boolean
+    ''' <summary>
+    ''' Stored apart from IsInserted. Both may be True together, and nothing here reconciles them.
+    ''' </summary>
+    Public Property IsDeleted() As Boolean
+        Get
+            Return m_IsDeleted
+        End Get
+        Set(ByVal value As Boolean)
+            m_IsDeleted = value
+        End Set
+    End Property
+
+    Public Property Ref_Batch_Status_CD() As String
+        Get
+            Return m_Ref_Batch_Status_CD
+        End Get
+        Set(ByVal value As String)
+            m_Ref_Batch_Status_CD = value
+        End Set
+    End Property
+    Public Property Name_TX() As String
+        Get
+            Return m_Name_TX
+        End Get
+        Set(ByVal value As String)
+            m_Name_TX = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' No value means the date was never supplied, and nothing fills it by default.
+    ''' </summary>
+    Public Property Creat_DT() As Nullable(Of DateTime)
+        Get
+            Return m_Creat_DT
+        End Get
+        Set(ByVal value As Nullable(Of DateTime))
+            m_Creat_DT = value
+        End Set
+    End Property
+    Public Property Creat_BY() As String
+        Get
+            Return m_Creat_BY
+        End Get
+        Set(ByVal value As String)
+            m_Creat_BY = value
+        End Set
+    End Property
+    Public Property Mod_DT() As Nullable(Of DateTime)
+        Get
+            Return m_Mod_DT
+        End Get
+        Set(ByVal value As Nullable(Of DateTime))
+            m_Mod_DT = value
+        End Set
+    End Property
+    Public Property Mod_BY() As String
+        Get
+            Return m_Mod_BY
+        End Get
+        Set(ByVal value As String)
+            m_Mod_BY = value
+        End Set
+    End Property
+    ''' <summary>
+    ''' Any string is kept as given, including Nothing.
+    ''' </summary>
+    Public Property Activ_YN() As String
+        Get
+            Return m_Activ_YN
+        End Get
+        Set(ByVal value As String)
+            m_Activ_YN = value
+        End Set
+    End Property
+    Public Property OriginalMod_DT() As Nullable(Of DateTime)
+        Get
+            Return m_OriginalMod_DT
+        End Get
+        Set(ByVal value As Nullable(Of DateTime))
+            m_OriginalMod_DT = value
+        End Set
+    End Property
+End Class

@@ -1,0 +1,137 @@
+''' <summary>
+''' Reference-table record for a warehouse location type, keyed by the string
+''' Ref_Warehouse_Loc_Type_CD. Being Serializable, it travels by its field names.
+''' </summary>
+<Serializable> _
+Public Class dtoRefWarehouseLocType
+    ''' <summary>
+    ''' The code is stored exactly as given, with no trimming, case change or length limit.
+    ''' </summary>
+    Private m_Ref_Warehouse_Loc_Type_CD As String
+    Private m_Name_TX As String
+    Private m_Creat_DT As Date?
+    Private m_Creat_BY As String
+    Private m_Mod_DT As Date?
+    Private m_Mod_BY As String
+    Private m_Activ_YN As String
+    Private m_OriginalMod_DT As Date?
+    Private m_DtoGUID As Guid
+    Private m_IsInserted As Boolean
+    Private m_HasChanges As Boolean
+    Private m_IsDeleted As Boolean
+
+    Public Property DtoGUID As Guid
+        Get
+            Return m_DtoGUID
+        End Get
+        Set(value As Guid)
+            m_DtoGUID = value
+        End Set
+    End Property
+
+    Public Property IsInserted As Boolean
+        Get
+            Return m_IsInserted
+        End Get
+        Set(value As Boolean)
+            m_IsInserted = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' This stays False after edits unless a caller sets it.
+    ''' </summary>
+    Public Property HasChanges As Boolean
+        Get
+            Return m_HasChanges
+        End Get
+        Set(value As Boolean)
+            m_HasChanges = value
+        End Set
+    End Property
+
+    Public Property IsDeleted As Boolean
+        Get
+            Return m_IsDeleted
+        End Get
+        Set(value As Boolean)
+            m_IsDeleted = value
+        End Set
+    End Property
+
+    Public Property Ref_Warehouse_Loc_Type_CD As String
+        Get
+            Return m_Ref_Warehouse_Loc_Type_CD
+        End Get
+        Set(value As String)
+            m_Ref_Warehouse_Loc_Type_CD = value
+        End Set
+    End Property
+
+    Public Property Name_TX As String
+        Get
+            Return m_Name_TX
+        End Get
+        Set(value As String)
+            m_Name_TX = value
+        End Set
+    End Property
+
+    Public Property Creat_DT As Date?
+        Get
+            Return m_Creat_DT
+        End Get
+        Set(value As Date?)
+            m_Creat_DT = value
+        End Set
+    End Property
+
+    Public Property Creat_BY As String
+        Get
+            Return m_Creat_BY
+        End Get
+        Set(value As String)
+            m_Creat_BY = value
+        End Set
+    End Property
+
+    Public Property Mod_DT As Date?
+        Get
+            Return m_Mod_DT
+        End Get
+        Set(value As Date?)
+            m_Mod_DT = value
+        End Set
+    End Property
+
+    Public Property Mod_BY As String
+        Get
+            Return m_Mod_BY
+        End Get
+        Set(value As String)
+            m_Mod_BY = value
+        End Set
+    End Property
+
+    Public Property Activ_YN As String
+        Get
+            Return m_Activ_YN
+        End Get
+        Set(value As String)
+            m_Activ_YN = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' This is held separately from Mod_DT and never copied from it.
+    ''' </summary>
+    Public Property OriginalMod_DT As Date?
+        Get
+            Return m_OriginalMod_DT
+        End Get
+        Set(value As Date?)
+            m_OriginalMod_DT = value
+        End Set
+    End Property
+
+End Class
