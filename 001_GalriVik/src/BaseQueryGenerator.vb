@@ -54,7 +54,7 @@ Public MustInherit Class BaseQueryGenerator
                         m_QueryString += " where "
                     ElseIf dq.Criteria(i).StaticInValues.Count > 0 Then
                         Dim InVals As String = String.Empty
-                        For Each val In dq.Criteria(i).StaticInValues
+                        For Each inValue In dq.Criteria(i).StaticInValues
                             ' Each listed value gets its own placeholder. For example, three
                             ' values with the counter at 2 give prefix3, prefix4, prefix5.
                             m_ParamNumber += 1
@@ -62,7 +62,7 @@ Public MustInherit Class BaseQueryGenerator
                                 InVals += ", "
                             End If
                             InVals += Me.m_ParamPrefix & Me.m_ParamNumber.ToString
-                            AddParam(Me.m_ParamNumber, val, dq.Criteria(i).DataType)
+                            AddParam(Me.m_ParamNumber, inValue, dq.Criteria(i).DataType)
                         Next
                         m_QueryString += InVals
                     End If
@@ -116,7 +116,7 @@ Public MustInherit Class BaseQueryGenerator
         If dqc.StartParen = True Then
             m_QueryString += "("
         End If
-        If dqc.op = DataqueryOps.EqualTo Then
+        If dqc.op = DataqueryOps._Equals Then
             Me.m_ParamNumber += 1
             AddEqualsCondition(dqc, Me.m_ParamNumber)
         ElseIf dqc.op = DataqueryOps.GreaterThan Then
