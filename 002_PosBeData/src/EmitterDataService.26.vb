@@ -36,7 +36,7 @@ Partial Public Class EmitterDataService
         ' instances passed in dto. A caller that keeps using its own array will not see values the
         ' service changed. If the response text is the JSON literal null, DeserializeObject
         ' returns Nothing and reading the property throws NullReferenceException.
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_groupbyvendorsalesreportlist)(o).v_groupbyvendorsalesreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_groupbyvendorsalesreportlist)(o).v_groupbyvendorsalesreports
     End Function
 
 
@@ -59,7 +59,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_webitemslites" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_webitemslitelist)(o).v_webitemslites
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_webitemslitelist)(o).v_webitemslites
     End Function
 
     ''' <summary>
@@ -81,7 +81,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_webitemslites" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_webitemslitelist)(o).v_webitemslites
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_webitemslitelist)(o).v_webitemslites
     End Function
     ''' <summary>
     ''' Update methods send the whole array in one request. The returned list comes from the
@@ -97,7 +97,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_webitemslites" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_webitemslitelist)(o).v_webitemslites
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_webitemslitelist)(o).v_webitemslites
     End Function
 
     Public Function GetV_WebInventoryAmountSummarys(dq As GalriVik.DataQuery, ua As UserAuth) As List(Of dtoV_WebInventoryAmountSummary)
@@ -110,7 +110,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_webinventoryamountsummarys" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_webinventoryamountsummarylist)(o).v_webinventoryamountsummarys
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_webinventoryamountsummarylist)(o).v_webinventoryamountsummarys
     End Function
 
     ''' <summary>
@@ -127,7 +127,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_webinventoryamountsummarys" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_webinventoryamountsummarylist)(o).v_webinventoryamountsummarys
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_webinventoryamountsummarylist)(o).v_webinventoryamountsummarys
     End Function
     ''' <summary>
     ''' The edited summaries are sent as one list. The reply is parsed with the same marker and list
@@ -143,7 +143,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_webinventoryamountsummarys" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_webinventoryamountsummarylist)(o).v_webinventoryamountsummarys
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_webinventoryamountsummarylist)(o).v_webinventoryamountsummarys
     End Function
 
     Public Function GetV_ItemsByWarehouseLocationReports(dq As GalriVik.DataQuery, ua As UserAuth) As List(Of dtoV_ItemsByWarehouseLocationReport)
@@ -156,7 +156,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_itemsbywarehouselocationreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_itemsbywarehouselocationreportlist)(o).v_itemsbywarehouselocationreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_itemsbywarehouselocationreportlist)(o).v_itemsbywarehouselocationreports
     End Function
 
     ''' <summary>
@@ -173,7 +173,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_itemsbywarehouselocationreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_itemsbywarehouselocationreportlist)(o).v_itemsbywarehouselocationreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_itemsbywarehouselocationreportlist)(o).v_itemsbywarehouselocationreports
     End Function
     Public Function UpdateV_ItemsByWarehouseLocationReports(dto() As dtoV_ItemsByWarehouseLocationReport, ua As UserAuth) As List(Of dtoV_ItemsByWarehouseLocationReport)
         Dim rq As New Request
@@ -185,7 +185,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_itemsbywarehouselocationreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_itemsbywarehouselocationreportlist)(o).v_itemsbywarehouselocationreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_itemsbywarehouselocationreportlist)(o).v_itemsbywarehouselocationreports
     End Function
 
     Public Function GetV_InventoryItemsReceivingReports(dq As GalriVik.DataQuery, ua As UserAuth) As List(Of dtoV_InventoryItemsReceivingReport)
@@ -198,7 +198,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventoryitemsreceivingreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventoryitemsreceivingreportlist)(o).v_inventoryitemsreceivingreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventoryitemsreceivingreportlist)(o).v_inventoryitemsreceivingreports
     End Function
 
     ''' <summary>
@@ -215,7 +215,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventoryitemsreceivingreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventoryitemsreceivingreportlist)(o).v_inventoryitemsreceivingreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventoryitemsreceivingreportlist)(o).v_inventoryitemsreceivingreports
     End Function
     Public Function UpdateV_InventoryItemsReceivingReports(dto() As dtoV_InventoryItemsReceivingReport, ua As UserAuth) As List(Of dtoV_InventoryItemsReceivingReport)
         Dim rq As New Request
@@ -227,7 +227,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventoryitemsreceivingreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventoryitemsreceivingreportlist)(o).v_inventoryitemsreceivingreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventoryitemsreceivingreportlist)(o).v_inventoryitemsreceivingreports
     End Function
 
     ''' <summary>
@@ -244,7 +244,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventorysystemadjustedtozeroreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventorysystemadjustedtozeroreportlist)(o).v_inventorysystemadjustedtozeroreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventorysystemadjustedtozeroreportlist)(o).v_inventorysystemadjustedtozeroreports
     End Function
 
     Public Function GetV_InventorySystemAdjustedToZeroReportWithDetails(Id As Decimal, ua As UserAuth) As List(Of dtoV_InventorySystemAdjustedToZeroReport)
@@ -257,7 +257,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventorysystemadjustedtozeroreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventorysystemadjustedtozeroreportlist)(o).v_inventorysystemadjustedtozeroreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventorysystemadjustedtozeroreportlist)(o).v_inventorysystemadjustedtozeroreports
     End Function
     Public Function UpdateV_InventorySystemAdjustedToZeroReports(dto() As dtoV_InventorySystemAdjustedToZeroReport, ua As UserAuth) As List(Of dtoV_InventorySystemAdjustedToZeroReport)
         Dim rq As New Request
@@ -269,7 +269,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventorysystemadjustedtozeroreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventorysystemadjustedtozeroreportlist)(o).v_inventorysystemadjustedtozeroreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventorysystemadjustedtozeroreportlist)(o).v_inventorysystemadjustedtozeroreports
     End Function
 
     ''' <summary>
@@ -286,7 +286,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventoryvaluebywarehousereports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventoryvaluebywarehousereportlist)(o).v_inventoryvaluebywarehousereports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventoryvaluebywarehousereportlist)(o).v_inventoryvaluebywarehousereports
     End Function
 
     Public Function GetV_InventoryValueByWarehouseReportWithDetails(Id As Decimal, ua As UserAuth) As List(Of dtoV_InventoryValueByWarehouseReport)
@@ -299,7 +299,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventoryvaluebywarehousereports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventoryvaluebywarehousereportlist)(o).v_inventoryvaluebywarehousereports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventoryvaluebywarehousereportlist)(o).v_inventoryvaluebywarehousereports
     End Function
     Public Function UpdateV_InventoryValueByWarehouseReports(dto() As dtoV_InventoryValueByWarehouseReport, ua As UserAuth) As List(Of dtoV_InventoryValueByWarehouseReport)
         Dim rq As New Request
@@ -311,7 +311,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventoryvaluebywarehousereports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventoryvaluebywarehousereportlist)(o).v_inventoryvaluebywarehousereports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventoryvaluebywarehousereportlist)(o).v_inventoryvaluebywarehousereports
     End Function
 
     Public Function GetV_Inventory_Itemss(dq As GalriVik.DataQuery, ua As UserAuth) As List(Of dtoV_Inventory_Items)
@@ -329,7 +329,7 @@ Partial Public Class EmitterDataService
         Dim o = SendRequest(jsonm, "v_inventory_itemss" + Chr(34) + ":")
         ' The property name here must match the marker passed to SendRequest one line above,
         ' doubled s included.
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventory_itemslist)(o).v_inventory_itemss
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventory_itemslist)(o).v_inventory_itemss
     End Function
 
     Public Function GetV_Inventory_ItemsWithDetails(Id As Decimal, ua As UserAuth) As List(Of dtoV_Inventory_Items)
@@ -342,7 +342,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventory_itemss" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventory_itemslist)(o).v_inventory_itemss
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventory_itemslist)(o).v_inventory_itemss
     End Function
     Public Function UpdateV_Inventory_Itemss(dto() As dtoV_Inventory_Items, ua As UserAuth) As List(Of dtoV_Inventory_Items)
         Dim rq As New Request
@@ -354,7 +354,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventory_itemss" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventory_itemslist)(o).v_inventory_itemss
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventory_itemslist)(o).v_inventory_itemss
     End Function
 
     ''' <summary>
@@ -370,7 +370,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventoryturnsbycategoryreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventoryturnsbycategoryreportlist)(o).v_inventoryturnsbycategoryreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventoryturnsbycategoryreportlist)(o).v_inventoryturnsbycategoryreports
     End Function
 
     Public Function GetV_InventoryTurnsByCategoryReportWithDetails(Id As Decimal, ua As UserAuth) As List(Of dtoV_InventoryTurnsByCategoryReport)
@@ -383,7 +383,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventoryturnsbycategoryreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventoryturnsbycategoryreportlist)(o).v_inventoryturnsbycategoryreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventoryturnsbycategoryreportlist)(o).v_inventoryturnsbycategoryreports
     End Function
     Public Function UpdateV_InventoryTurnsByCategoryReports(dto() As dtoV_InventoryTurnsByCategoryReport, ua As UserAuth) As List(Of dtoV_InventoryTurnsByCategoryReport)
         Dim rq As New Request
@@ -395,7 +395,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_inventoryturnsbycategoryreports" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_inventoryturnsbycategoryreportlist)(o).v_inventoryturnsbycategoryreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_inventoryturnsbycategoryreportlist)(o).v_inventoryturnsbycategoryreports
     End Function
 
     Public Function GetV_MiscItemReportss(dq As GalriVik.DataQuery, ua As UserAuth) As List(Of dtoV_MiscItemReports)
@@ -410,7 +410,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_miscitemreportss" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_miscitemreportslist)(o).v_miscitemreportss
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_miscitemreportslist)(o).v_miscitemreportss
     End Function
 
     ''' <summary>
@@ -427,7 +427,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_miscitemreportss" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_miscitemreportslist)(o).v_miscitemreportss
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_miscitemreportslist)(o).v_miscitemreportss
     End Function
     Public Function UpdateV_MiscItemReportss(dto() As dtoV_MiscItemReports, ua As UserAuth) As List(Of dtoV_MiscItemReports)
         Dim rq As New Request
@@ -439,7 +439,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_miscitemreportss" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_miscitemreportslist)(o).v_miscitemreportss
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_miscitemreportslist)(o).v_miscitemreportss
     End Function
 
     Public Function GetV_WebItemImages(dq As GalriVik.DataQuery, ua As UserAuth) As List(Of dtoV_WebItemImage)
@@ -452,7 +452,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_webitemimages" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_webitemimagelist)(o).v_webitemimages
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_webitemimagelist)(o).v_webitemimages
     End Function
 
     ''' <summary>
@@ -469,7 +469,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_webitemimages" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_webitemimagelist)(o).v_webitemimages
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_webitemimagelist)(o).v_webitemimages
     End Function
     Public Function UpdateV_WebItemImages(dto() As dtoV_WebItemImage, ua As UserAuth) As List(Of dtoV_WebItemImage)
         Dim rq As New Request
@@ -481,7 +481,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_webitemimages" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_webitemimagelist)(o).v_webitemimages
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_webitemimagelist)(o).v_webitemimages
     End Function
 
     ''' <summary>
@@ -498,7 +498,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_salessummarywithtaxs" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_salessummarywithtaxlist)(o).v_salessummarywithtaxs
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_salessummarywithtaxlist)(o).v_salessummarywithtaxs
     End Function
 
     Public Function GetV_SalesSummaryWithTaxWithDetails(Id As Decimal, ua As UserAuth) As List(Of dtoV_SalesSummaryWithTax)
@@ -511,7 +511,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_salessummarywithtaxs" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_salessummarywithtaxlist)(o).v_salessummarywithtaxs
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_salessummarywithtaxlist)(o).v_salessummarywithtaxs
     End Function
     Public Function UpdateV_SalesSummaryWithTaxs(dto() As dtoV_SalesSummaryWithTax, ua As UserAuth) As List(Of dtoV_SalesSummaryWithTax)
         Dim rq As New Request
@@ -523,7 +523,7 @@ Partial Public Class EmitterDataService
         Dim jsonm As String
         jsonm = Newtonsoft.Json.JsonConvert.SerializeObject(rqm, Formatting.None)
         Dim o = SendRequest(jsonm, "v_salessummarywithtaxs" + Chr(34) + ":")
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_salessummarywithtaxlist)(o).v_salessummarywithtaxs
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_salessummarywithtaxlist)(o).v_salessummarywithtaxs
     End Function
 
     ''' <summary>
@@ -542,7 +542,7 @@ Partial Public Class EmitterDataService
         Dim o = SendRequest(jsonm, "v_topsixvendorreports" + Chr(34) + ":")
         ' Read the list from the same property named in the marker above. A JSON null reply throws
         ' here, as in the other methods.
-        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of PosCommon.dtov_topsixvendorreportlist)(o).v_topsixvendorreports
+        Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of dtov_topsixvendorreportlist)(o).v_topsixvendorreports
     End Function
 
 End Class
