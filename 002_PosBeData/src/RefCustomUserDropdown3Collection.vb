@@ -2,7 +2,6 @@ Imports System.Data.SqlClient
 Imports System.Data.Linq
 Imports System.Data.Linq.Mapping
 Imports System.ServiceModel
-Imports Emitter = Emitter.Service
 Imports System.Xml.Serialization
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel.DataAnnotations

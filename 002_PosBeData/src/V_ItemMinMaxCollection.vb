@@ -63,7 +63,7 @@ Public Class V_ItemMinMaxCollection
 
       ' Loading replaces the current contents instead of appending to them.
       Me.ClearItems()
-      Dim EmitterDataSrvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+      Dim EmitterDataSrvc As EmitterDataService = m_DataManager.EmitterDataService
       Dim dtoList As PosCommon.dtoV_ItemMinMax()
       If EmitterDataSrvc IsNot Nothing Then
          dtoList = EmitterDataSrvc.GetV_ItemMinMaxs(Query.DataQuery, m_DataManager.UserAuth).ToArray
@@ -80,7 +80,7 @@ Public Class V_ItemMinMaxCollection
    Public Overrides Sub LoadDataWithDetails(ByVal Id As Decimal)
 
       Me.ClearItems()
-      Dim EmitterDataSrvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+      Dim EmitterDataSrvc As EmitterDataService = m_DataManager.EmitterDataService
       Dim DtoList As PosCommon.dtoV_ItemMinMax()
       If EmitterDataSrvc IsNot Nothing Then
          DtoList = EmitterDataSrvc.GetV_ItemMinMaxWithDetails(Id, m_DataManager.UserAuth).ToArray
@@ -101,7 +101,7 @@ Public Class V_ItemMinMaxCollection
       ' GUID.
       DtoList.AddRange((From s In Me Where s.HasChanges Or s.IsInserted Select s.GetDto))
       DtoList.AddRange(From dBo In Me.DeletedItems Select dBo.GetDto)
-      Dim EmitterDataSrvc As Emitter.EmitterDataService = m_DataManager.EmitterDataService
+      Dim EmitterDataSrvc As EmitterDataService = m_DataManager.EmitterDataService
       Dim dtoList1 As PosCommon.dtoV_ItemMinMax()
       If EmitterDataSrvc IsNot Nothing Then
          dtoList1 = EmitterDataSrvc.UpdateV_ItemMinMaxs(DtoList.ToArray, m_DataManager.UserAuth).ToArray
